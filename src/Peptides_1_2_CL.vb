@@ -1,4 +1,3 @@
-Imports System.Drawing.Text.TextRenderingHint
 Imports System.Windows.Forms
 Imports VB = Microsoft.VisualBasic
 Public Class Peptides_1_2_CL
