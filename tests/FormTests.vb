@@ -20,6 +20,10 @@ Public Class FormTests
         Return form.Controls(name)
     End Function
 
+    Private Function Texts(ParamArray names As String()) As String()
+        Return names.Select(Function(name) Box(name).Text).ToArray()
+    End Function
+
     Private Function Rows(name As String) As String()
         Return CType(Box(name), ListBox).Items.Cast(Of String)().ToArray()
     End Function
@@ -72,13 +76,12 @@ Public Class FormTests
     <Fact>
     Public Sub Peptide1SelectedByKeyboardOrMouse()
         SelectByKey("TextBox1", "KPEPTIDEK", 1, 7)
-        Assert.Equal({"2", "8", "7", "800.3678", "PEPTIDE-DSS-OH"},
-                     {Box("TextBox2").Text, Box("TextBox3").Text, Box("TextBox4").Text, Box("TextBox6").Text, Box("TextBox5").Text})
+        Assert.Equal({"2", "8", "7", "800.3678", "PEPTIDE-DSS-OH"}, Texts("TextBox2", "TextBox3", "TextBox4", "TextBox6", "TextBox5"))
 
         ' A mouse move only updates the positions; the mass follows on mouse up.
         CType(Box("TextBox1"), TextBox).Select(7, 1)
         Raise("TextBox1", "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 0, 0, 0))
-        Assert.Equal({"8", "8", "1", "800.3678"}, {Box("TextBox2").Text, Box("TextBox3").Text, Box("TextBox4").Text, Box("TextBox6").Text})
+        Assert.Equal({"8", "8", "1", "800.3678"}, Texts("TextBox2", "TextBox3", "TextBox4", "TextBox6"))
         Raise("TextBox1", "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Assert.Equal("148.0610", Box("TextBox6").Text)
         Assert.Equal("E-DSS-OH", Box("TextBox5").Text)
@@ -87,11 +90,9 @@ Public Class FormTests
     <Fact>
     Public Sub Peptide2SelectedByMouseOrKeyboard()
         SelectByMouse("TextBox7", "KGA", 1, 2)
-        Assert.Equal({"2", "3", "2", "147.0770", "HO-DSS-GA"},
-                     {Box("TextBox8").Text, Box("TextBox9").Text, Box("TextBox10").Text, Box("TextBox11").Text, Box("TextBox5").Text})
+        Assert.Equal({"2", "3", "2", "147.0770", "HO-DSS-GA"}, Texts("TextBox8", "TextBox9", "TextBox10", "TextBox11", "TextBox5"))
         SelectByKey("TextBox7", "KGA", 0, 0)
-        Assert.Equal({"1", "0", "0", "19.0184", "HO-DSS-OH"},
-                     {Box("TextBox8").Text, Box("TextBox9").Text, Box("TextBox10").Text, Box("TextBox11").Text, Box("TextBox5").Text})
+        Assert.Equal({"1", "0", "0", "19.0184", "HO-DSS-OH"}, Texts("TextBox8", "TextBox9", "TextBox10", "TextBox11", "TextBox5"))
     End Sub
 
     <Fact>
@@ -113,18 +114,16 @@ Public Class FormTests
     Public Sub CleavableReagentsFillOnlyTheirCleavedMasses()
         SelectPeptideAndGA()
         Pick("EGS")
-        Assert.Equal({"882.3733", "944.4100", "229.0824", "291.1192"},
-                     {Box("TextBox13").Text, Box("TextBox14").Text, Box("TextBox15").Text, Box("TextBox16").Text})
+        Assert.Equal({"882.3733", "944.4100", "229.0824", "291.1192"}, Texts("TextBox13", "TextBox14", "TextBox15", "TextBox16"))
         Assert.Equal(6, Rows("ListBox2").Length)
         Assert.Equal({"+1  b1   G     58.0293    140.0348    202.0716  y1   A     90.0555    172.0610    234.0978"}, Rows("ListBox3"))
 
         Pick("DTSP")
-        Assert.Equal({"888.3661", "", "235.0753", ""},
-                     {Box("TextBox13").Text, Box("TextBox14").Text, Box("TextBox15").Text, Box("TextBox16").Text})
+        Assert.Equal({"888.3661", "", "235.0753", ""}, Texts("TextBox13", "TextBox14", "TextBox15", "TextBox16"))
         Assert.Equal({"+1  b1   G     58.0293    146.0276  y1   A     90.0555    178.0538"}, Rows("ListBox3"))
 
         Pick("DSS")
-        Assert.Equal({"", "", "", ""}, {Box("TextBox13").Text, Box("TextBox14").Text, Box("TextBox15").Text, Box("TextBox16").Text})
+        Assert.Equal({"", "", "", ""}, Texts("TextBox13", "TextBox14", "TextBox15", "TextBox16"))
         Assert.Empty(Rows("ListBox2"))
         Assert.Empty(Rows("ListBox3"))
     End Sub
