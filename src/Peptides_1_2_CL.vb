@@ -37,7 +37,7 @@ Public Class Peptides_1_2_CL
         ListBox3.Items.Clear()
     End Sub
 
-    Private Sub Ll()
+    Private Sub CalculateMasses()
         Dim b, c, d As String 'residue symbols
         Dim H As Object = 1.00783, H2O As Object = 18.01057, H3O As Object = 19.01839
         Dim i, j, k, l, m, n, o, p, q As Object, Pep1 As Integer
@@ -251,7 +251,7 @@ Public Class Peptides_1_2_CL
         TextBox4.Text = TextBox1.SelectionLength
         TextBox5.Text = TextBox1.SelectedText
         L1 = TextBox1.SelectionLength
-        Ll()
+        CalculateMasses()
     End Sub
 
     Private Sub TextBox7_TextBox7_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox7.KeyUp
@@ -260,7 +260,7 @@ Public Class Peptides_1_2_CL
         TextBox10.Text = TextBox7.SelectionLength
         TextBox5.Text = TextBox7.SelectedText
         L2 = TextBox7.SelectionLength
-        Ll()
+        CalculateMasses()
     End Sub
 
     Private Sub TextBox1_TextBox1_MouseUp(ByVal sender As Object, ByVal ee As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseUp
@@ -278,7 +278,7 @@ Public Class Peptides_1_2_CL
                 TextBox4.Text = L1
             End If
         End If
-        Ll()
+        CalculateMasses()
     End Sub
 
     Private Sub TextBox7_TextBox7_MouseUp(ByVal sender As Object, ByVal ee As System.Windows.Forms.MouseEventArgs) Handles TextBox7.MouseUp
@@ -296,7 +296,7 @@ Public Class Peptides_1_2_CL
                 TextBox10.Text = L2
             End If
         End If
-        Ll()
+        CalculateMasses()
     End Sub
 
     ''' <summary>
@@ -388,7 +388,7 @@ Public Class Peptides_1_2_CL
         CLcl2(6) = 571
         CLcl2(7) = 0
         CLcl2(8) = 455.08625
-        ' Assigning SelectedIndex raises SelectedIndexChanged, which sets CL and CLN and runs Ll
+        ' Assigning SelectedIndex raises SelectedIndexChanged, which sets CL and CLN and runs CalculateMasses
         ' once on the empty boxes.
         ComboBox1.SelectedIndex = 0
         CL = 0
@@ -400,7 +400,7 @@ Public Class Peptides_1_2_CL
         CL = ComboBox1.SelectedIndex
         CLN = ComboBox1.SelectedItem
         TextBox5.Text = TextBox1.SelectedText + "-" + CLN + "-" + TextBox7.SelectedText
-        Ll()
+        CalculateMasses()
     End Sub
 
     Private Sub Peptides_1_2_CL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
