@@ -212,7 +212,7 @@ Public Class Peptides_1_2_CL
         Next
     End Sub
 
-    Private Sub TextBox1_TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
+    Private Sub TextBox1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         ' Letters are uppercased and anything outside the 20 residue codes is dropped. Any other
         ' character would add nothing to the mass.
         TextBox1.Text = UCase(TextBox1.Text)
@@ -229,7 +229,7 @@ Public Class Peptides_1_2_CL
         TextBox1.SelectionStart = Len(sx1)
     End Sub
 
-    Private Sub TextBox7_TextBox7_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
+    Private Sub TextBox7_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
         TextBox7.Text = UCase(TextBox7.Text)
         Dim sx, sx1 As String
         Dim sidx As String = "ACDEFGHIKLMNPQRSTVWY", sy As String, iv As Integer
@@ -243,7 +243,7 @@ Public Class Peptides_1_2_CL
         TextBox7.SelectionStart = Len(sx1)
     End Sub
 
-    Private Sub TextBox1_TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
+    Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
         ' SelectionStart counts from 0 while the boxes count from 1. Selecting positions 3 to 4
         ' gives SelectionStart 2 and length 2, shown as Start 3 and End 4.
         TextBox2.Text = TextBox1.SelectionStart + 1
@@ -254,7 +254,7 @@ Public Class Peptides_1_2_CL
         CalculateMasses()
     End Sub
 
-    Private Sub TextBox7_TextBox7_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox7.KeyUp
+    Private Sub TextBox7_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox7.KeyUp
         TextBox8.Text = TextBox7.SelectionStart + 1
         TextBox9.Text = TextBox7.SelectionStart + TextBox7.SelectionLength
         TextBox10.Text = TextBox7.SelectionLength
@@ -263,7 +263,7 @@ Public Class Peptides_1_2_CL
         CalculateMasses()
     End Sub
 
-    Private Sub TextBox1_TextBox1_MouseUp(ByVal sender As Object, ByVal ee As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseUp
+    Private Sub TextBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseUp
         TextBox2.Text = TextBox1.SelectionStart + 1
         TextBox3.Text = TextBox1.SelectionStart + TextBox1.SelectionLength
         TextBox4.Text = TextBox1.SelectionLength
@@ -281,7 +281,7 @@ Public Class Peptides_1_2_CL
         CalculateMasses()
     End Sub
 
-    Private Sub TextBox7_TextBox7_MouseUp(ByVal sender As Object, ByVal ee As System.Windows.Forms.MouseEventArgs) Handles TextBox7.MouseUp
+    Private Sub TextBox7_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox7.MouseUp
         TextBox8.Text = TextBox7.SelectionStart + 1
         TextBox9.Text = TextBox7.SelectionStart + TextBox7.SelectionLength
         TextBox10.Text = TextBox7.SelectionLength
@@ -303,7 +303,7 @@ Public Class Peptides_1_2_CL
     ''' Only the position boxes are updated here. Masses are recalculated on mouse up, not on every
     ''' move.
     ''' </summary>
-    Private Sub TextBox1_MouseMove(ByVal sender As Object, ByVal ee As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseMove
+    Private Sub TextBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox1.MouseMove
         TextBox2.Text = TextBox1.SelectionStart + 1
         TextBox3.Text = TextBox1.SelectionStart + TextBox1.SelectionLength
         TextBox4.Text = TextBox1.SelectionLength
@@ -320,7 +320,7 @@ Public Class Peptides_1_2_CL
         End If
     End Sub
 
-    Private Sub TextBox7_MouseMove(ByVal sender As Object, ByVal ee As System.Windows.Forms.MouseEventArgs) Handles TextBox7.MouseMove
+    Private Sub TextBox7_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TextBox7.MouseMove
         TextBox8.Text = TextBox7.SelectionStart + 1
         TextBox9.Text = TextBox7.SelectionStart + TextBox7.SelectionLength
         TextBox10.Text = TextBox7.SelectionLength
