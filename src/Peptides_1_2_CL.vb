@@ -216,31 +216,31 @@ Public Class Peptides_1_2_CL
         ' Letters are uppercased and anything outside the 20 residue codes is dropped. Any other
         ' character would add nothing to the mass.
         TextBox1.Text = UCase(TextBox1.Text)
-        Dim sx, sx1 As String
-        Dim sidx As String = "ACDEFGHIKLMNPQRSTVWY", sy As String, iv As Integer
-        sx = TextBox1.Text
-        sx1 = ""
-        For iv = 1 To Len(sx)
-            sy = Mid(sx, iv, 1)
-            If InStr(sidx, sy) > 0 Then sx1 += sy
+        Dim Typed, Kept As String
+        Dim Residues As String = "ACDEFGHIKLMNPQRSTVWY", Letter As String, Pos As Integer
+        Typed = TextBox1.Text
+        Kept = ""
+        For Pos = 1 To Len(Typed)
+            Letter = Mid(Typed, Pos, 1)
+            If InStr(Residues, Letter) > 0 Then Kept += Letter
         Next
-        TextBox1.Text = sx1
+        TextBox1.Text = Kept
         ' Assigning Text moves the caret, so it is put back at the end to let typing continue.
-        TextBox1.SelectionStart = Len(sx1)
+        TextBox1.SelectionStart = Len(Kept)
     End Sub
 
     Private Sub TextBox7_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
         TextBox7.Text = UCase(TextBox7.Text)
-        Dim sx, sx1 As String
-        Dim sidx As String = "ACDEFGHIKLMNPQRSTVWY", sy As String, iv As Integer
-        sx = TextBox7.Text
-        sx1 = ""
-        For iv = 1 To Len(sx)
-            sy = Mid(sx, iv, 1)
-            If InStr(sidx, sy) > 0 Then sx1 += sy
+        Dim Typed, Kept As String
+        Dim Residues As String = "ACDEFGHIKLMNPQRSTVWY", Letter As String, Pos As Integer
+        Typed = TextBox7.Text
+        Kept = ""
+        For Pos = 1 To Len(Typed)
+            Letter = Mid(Typed, Pos, 1)
+            If InStr(Residues, Letter) > 0 Then Kept += Letter
         Next
-        TextBox7.Text = sx1
-        TextBox7.SelectionStart = Len(sx1)
+        TextBox7.Text = Kept
+        TextBox7.SelectionStart = Len(Kept)
     End Sub
 
     Private Sub TextBox1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox1.KeyUp
