@@ -40,7 +40,7 @@ Public Class Peptides_1_2_CL
     Private Sub CalculateMasses()
         Dim b, c, d As String 'residue symbols
         Dim H As Object = 1.00783, H2O As Object = 18.01057, H3O As Object = 19.01839
-        Dim i, j, k, l, m, n, o, p, q As Object, Pep1 As Integer
+        Dim i, j, k, l, m, n, o, p, q As Object, Pos As Integer
         Dim Seq1, Seq2 As Object
         TextBox6.Text = ""
         TextBox11.Text = ""
@@ -60,8 +60,8 @@ Public Class Peptides_1_2_CL
             k = H3O
             Seq1 = "HO"
         End If
-        For Pep1 = 1 To i
-            b = Mid(Seq1, Pep1, 1)
+        For Pos = 1 To i
+            b = Mid(Seq1, Pos, 1)
             k += a(Asc(b))
         Next
         m = k + CLcl1(CL)
@@ -80,8 +80,8 @@ Public Class Peptides_1_2_CL
         End If
         TextBox5.Text = Seq1 + "-" + CLN + "-" + Seq2
         TextBox5.SelectionLength = 1
-        For Pep1 = 1 To j
-            d = Mid(Seq2, Pep1, 1)
+        For Pos = 1 To j
+            d = Mid(Seq2, Pos, 1)
             o += a(Asc(d))
         Next
         p = o + CLcl1(CL)
@@ -94,19 +94,19 @@ Public Class Peptides_1_2_CL
         TextBox11.Text = Format(o, "######.0000")
         TextBox12.Text = Format(l, "######.0000")
         Dim R As Integer, X As String
-        Dim C0, O0, BP, BP10 As Object
+        Dim C0, O0, MaxLength, ColumnWidth As Object
         Dim C10, CR10, X0, CC1, XC1, CC2, XC2 As Double
         Dim A2, B2, Z2, ZR2, Y2, YR2, C1, X12, C2, X2, ZB0, ZBCL2 As String
         Dim C40, CR40, X40, CC4, XC4, CC5, XC5 As Double
         Dim A4, B4, Z4, ZR4, Y4, YR4, C4, X42, C5, X5, Z20, Z24 As String
         C0 = H
         O0 = H
-        BP10 = 12
+        ColumnWidth = 12
         ' There is one row per split point of the longer peptide. When one peptide is shorter, its
         ' half of the row is filled with spaces.
-        BP = i
-        If j > i Then BP = j
-        For R = 1 To BP - 1
+        MaxLength = i
+        If j > i Then MaxLength = j
+        For R = 1 To MaxLength - 1
             c = Mid(Seq1, R, 1)
             If R < i Then
                 ' C0 is the running b-ion mass, a proton plus residues 1..R.
@@ -125,14 +125,14 @@ Public Class Peptides_1_2_CL
                 B2 = Format(i - R, "###")
                 B2 += Space(4 - Len(B2))
                 Z2 = Format(C0, "######.0000")
-                ' Each mass is right-aligned in a 12-character column, set by BP10.
-                Z2 = Space(BP10 - Len(Z2)) + Z2
+                ' Each mass is right-aligned in a 12-character column, set by ColumnWidth.
+                Z2 = Space(ColumnWidth - Len(Z2)) + Z2
                 ZR2 = Format(CR10, "######.0000")
-                ZR2 = Space(BP10 - Len(ZR2)) + ZR2
+                ZR2 = Space(ColumnWidth - Len(ZR2)) + ZR2
                 Y2 = Format(C10, "######.0000")
-                Y2 = Space(BP10 - Len(Y2)) + Y2
+                Y2 = Space(ColumnWidth - Len(Y2)) + Y2
                 YR2 = Format(X0, "######.0000")
-                YR2 = Space(BP10 - Len(YR2)) + YR2
+                YR2 = Space(ColumnWidth - Len(YR2)) + YR2
                 ' Mid(Seq1, R + 1, 1) is the first residue of the matching y fragment.
                 ZB0 = "+1  b" + A2 + c + Z2 + ZR2 + "  y" + B2 + Mid(Seq1, R + 1, 1) + Y2 + YR2
                 ' A second cleaved column is added only inside this branch, so it appears only
@@ -141,16 +141,16 @@ Public Class Peptides_1_2_CL
                     CC1 = C0 + CLcl1(CL)
                     XC1 = C10 + CLcl1(CL)
                     C1 = Format(CC1, "######.0000")
-                    C1 = Space(BP10 - Len(C1)) + C1
+                    C1 = Space(ColumnWidth - Len(C1)) + C1
                     X12 = Format(XC1, "######.0000")
-                    X12 = Space(BP10 - Len(X12)) + X12
+                    X12 = Space(ColumnWidth - Len(X12)) + X12
                     If CLcl2(CL) > 0 Then
                         CC2 = C0 + CLcl2(CL)
                         XC2 = C10 + CLcl2(CL)
                         C2 = Format(CC2, "######.0000")
-                        C2 = Space(BP10 - Len(C2)) + C2
+                        C2 = Space(ColumnWidth - Len(C2)) + C2
                         X2 = Format(XC2, "######.0000")
-                        X2 = Space(BP10 - Len(X2)) + X2
+                        X2 = Space(ColumnWidth - Len(X2)) + X2
                     Else
                         C2 = ""
                         X2 = ""
@@ -174,28 +174,28 @@ Public Class Peptides_1_2_CL
                 B4 = Format(j - R, "###")
                 B4 += Space(4 - Len(B4))
                 Z4 = Format(O0, "######.0000")
-                Z4 = Space(BP10 - Len(Z4)) + Z4
+                Z4 = Space(ColumnWidth - Len(Z4)) + Z4
                 ZR4 = Format(CR40, "######.0000")
-                ZR4 = Space(BP10 - Len(ZR4)) + ZR4
+                ZR4 = Space(ColumnWidth - Len(ZR4)) + ZR4
                 Y4 = Format(C40, "######.0000")
-                Y4 = Space(BP10 - Len(Y4)) + Y4
+                Y4 = Space(ColumnWidth - Len(Y4)) + Y4
                 YR4 = Format(X40, "######.0000")
-                YR4 = Space(BP10 - Len(YR4)) + YR4
+                YR4 = Space(ColumnWidth - Len(YR4)) + YR4
                 Z20 = "  b" + A4 + d + Z4 + ZR4 + "  y" + B4 + Mid(Seq2, R + 1, 1) + Y4 + YR4
                 If CLcl1(CL) > 0 Then
                     CC4 = O0 + CLcl1(CL)
                     XC4 = C40 + CLcl1(CL)
                     C4 = Format(CC4, "######.0000")
-                    C4 = Space(BP10 - Len(C4)) + C4
+                    C4 = Space(ColumnWidth - Len(C4)) + C4
                     X42 = Format(XC4, "######.0000")
-                    X42 = Space(BP10 - Len(X42)) + X42
+                    X42 = Space(ColumnWidth - Len(X42)) + X42
                     If CLcl2(CL) > 0 Then
                         CC5 = O0 + CLcl2(CL)
                         XC5 = C40 + CLcl2(CL)
                         C5 = Format(CC5, "######.0000")
-                        C5 = Space(BP10 - Len(C5)) + C5
+                        C5 = Space(ColumnWidth - Len(C5)) + C5
                         X5 = Format(XC5, "######.0000")
-                        X5 = Space(BP10 - Len(X5)) + X5
+                        X5 = Space(ColumnWidth - Len(X5)) + X5
                     Else
                         C5 = ""
                         X5 = ""
